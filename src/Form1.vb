@@ -24,7 +24,7 @@ Public Class Form1
 
         If Not String.IsNullOrWhiteSpace(vResposta) Then
             Do While (index <= rtb1.Text.LastIndexOf(vResposta))
-                rtb1.Find(vResposta, index, rtb1.TextLength, RichTextBoxFinds.None)
+                rtb1.Select(rtb1.Find(vResposta, index, rtb1.TextLength, RichTextBoxFinds.MatchCase), vResposta.Length)
                 rtb1.SelectionBackColor = Color.Orange
                 ' Moving one past each match start also catches overlapping matches. For example,
                 ' "aa" in "aaa" marks positions 0 and 1, then the loop stops at index 2.

@@ -62,6 +62,39 @@ Public Class Form1Tests
         File.Delete(path)
     End Sub
 
+    ' Puts text in the window, then runs Localizar and answers its InputBox with reply.
+    Private Shared Sub Localizar(form As Form1, text As String, reply As String)
+        form.rtb1.Text = text
+        Answer("Procurar", "OK", Sub(dialog) dialog.Controls.OfType(Of TextBox)().Single().Text = reply)
+        form.mnuLocalizar.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub LocalizarMarksEachMatchOfTheExactTextUpToTheLast()
+        Using form As New Form1()
+            form.Show()
+            Localizar(form, "Mundo mundo", "mundo")
+            Assert.Equal({6, 5}, {form.rtb1.SelectionStart, form.rtb1.SelectionLength})
+            Assert.Equal(Drawing.Color.Orange, form.rtb1.SelectionBackColor)
+            Assert.Equal("Mundo mundo", form.rtb1.Text)
+
+            ' Overlapping matches: "aa" in "aaa" is marked at 0 and at 1.
+            Localizar(form, "aaa", "aa")
+            Assert.Equal({1, 2}, {form.rtb1.SelectionStart, form.rtb1.SelectionLength})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LocalizarOfAnAbsentOrEmptyTextChangesNothing()
+        Using form As New Form1()
+            form.Show()
+            Localizar(form, "Olá mundo", "xyz")
+            Assert.Equal("Olá mundo", form.rtb1.Text)
+            Localizar(form, "Olá mundo", "")
+            Assert.Equal("Olá mundo", form.rtb1.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SairClosesTheWindowAndEndsTheProgram()
         Dim window As Form1 = Nothing
