@@ -28,7 +28,7 @@ Partial Class Form1
         Me.mnuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAbrir = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuLocalizar = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SairToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuSair = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
@@ -53,7 +53,7 @@ Partial Class Form1
         '
         'mnuItem
         '
-        Me.mnuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbrir, Me.mnuLocalizar, Me.SairToolStripMenuItem, Me.mnuSair})
+        Me.mnuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbrir, Me.mnuLocalizar, Me.ToolStripSeparator1, Me.mnuSair})
         Me.mnuItem.Name = "mnuItem"
         Me.mnuItem.Size = New System.Drawing.Size(66, 20)
         Me.mnuItem.Text = "Arquivos"
@@ -72,10 +72,10 @@ Partial Class Form1
         Me.mnuLocalizar.Size = New System.Drawing.Size(152, 22)
         Me.mnuLocalizar.Text = "Localizar"
         '
-        'SairToolStripMenuItem
+        'ToolStripSeparator1
         '
-        Me.SairToolStripMenuItem.Name = "SairToolStripMenuItem"
-        Me.SairToolStripMenuItem.Size = New System.Drawing.Size(149, 6)
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(149, 6)
         '
         'mnuSair
         '
@@ -106,7 +106,7 @@ Partial Class Form1
     Friend WithEvents mnuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuAbrir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuLocalizar As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SairToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuSair As System.Windows.Forms.ToolStripMenuItem
 
 End Class
