@@ -25,7 +25,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.rtb1 = New System.Windows.Forms.RichTextBox()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.mnuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuArquivos = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAbrir = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuLocalizar = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
@@ -44,19 +44,19 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArquivos})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(434, 24)
         Me.MenuStrip1.TabIndex = 1
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'mnuItem
+        'mnuArquivos
         '
-        Me.mnuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbrir, Me.mnuLocalizar, Me.ToolStripSeparator1, Me.mnuSair})
-        Me.mnuItem.Name = "mnuItem"
-        Me.mnuItem.Size = New System.Drawing.Size(66, 20)
-        Me.mnuItem.Text = "Arquivos"
+        Me.mnuArquivos.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbrir, Me.mnuLocalizar, Me.ToolStripSeparator1, Me.mnuSair})
+        Me.mnuArquivos.Name = "mnuArquivos"
+        Me.mnuArquivos.Size = New System.Drawing.Size(66, 20)
+        Me.mnuArquivos.Text = "Arquivos"
         '
         'mnuAbrir
         '
@@ -103,7 +103,7 @@ Partial Class Form1
     End Sub
     Friend WithEvents rtb1 As System.Windows.Forms.RichTextBox
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents mnuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArquivos As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuAbrir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuLocalizar As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
