@@ -9,10 +9,9 @@ Public Class Form1
     End Sub
 
     Private Sub mnuLocalizar_Click(sender As Object, e As EventArgs) Handles mnuLocalizar.Click
-        Dim vRtb1 As String = rtb1.Text
         ' Reassigning Text resets the formatting, so highlights from a previous search are cleared
         ' before the new ones are added.
-        rtb1.Text = vRtb1
+        rtb1.Text = rtb1.Text
         Dim vTexto, vTitulo, vResposta As String
         vTexto = "Informe o Texto "
         vTitulo = "Procurar"
